@@ -1,0 +1,54 @@
+Partial Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonClose As Button
+    Friend WithEvents ButtonStart As Button
+    Friend WithEvents ButtonClear As Button
+    Friend WithEvents ButtonStop As Button
+    Friend WithEvents PictureBoxSizeChangeRightTurquoise As PictureBox
+    Friend WithEvents PictureBoxGraph As PictureBox
+    Friend WithEvents LabelRc As Label
+    Friend WithEvents LabelRm As Label
+    Friend WithEvents LabelStep As Label
+    Friend WithEvents LabelRd As Label
+    Friend WithEvents LabelCount As Label
+    Friend WithEvents TextBoxRc As TextBox
+    Friend WithEvents TextBoxRm As TextBox
+    Friend WithEvents TextBoxRd As TextBox
+    Friend WithEvents TextBoxStep As TextBox
+    Friend WithEvents TextBoxCount As TextBox
+    Friend WithEvents CheckBoxRefresh As CheckBox
+    Friend WithEvents RadioButtonLoad As RadioButton
+    Friend WithEvents RadioButtonSave As RadioButton
+    Friend WithEvents GroupBoxFavorite As GroupBox
+    Friend WithEvents TextBoxRefreshSpan As TextBox
+    Friend WithEvents LabelRefreshCount As Label
+    Friend WithEvents LabelRemain As Label
+    Friend WithEvents CheckBoxLogOut As CheckBox
+    Friend WithEvents CheckBoxConvergenceStop As CheckBox
+    Friend WithEvents LabelCustomBlue As Label
+    Friend WithEvents LabelCustomGreen As Label
+    Friend WithEvents LabelCostumRed As Label
+    Friend WithEvents TextBoxBlue As TextBox
+    Friend WithEvents TextBoxGreen As TextBox
+    Friend WithEvents TextBoxRed As TextBox
+    Friend WithEvents TextBoxAlpha As TextBox
+    Friend WithEvents LabelAlpha As Label
+    Friend WithEvents GroupBoxLineColor As GroupBox
+    Friend WithEvents RadioButtonColorCustom As RadioButton
+    Friend WithEvents RadioButtonColor6 As RadioButton
+    Friend WithEvents RadioButtonColor5 As RadioButton
+    Friend WithEvents RadioButtonColor4 As RadioButton
+    Friend WithEvents RadioButtonColor3 As RadioButton
+    Friend WithEvents RadioButtonColor2 As RadioButton
+    Friend WithEvents RadioButtonColor1 As RadioButton
+    Friend WithEvents PictureBoxCamera As PictureBox
+    Friend WithEvents PictureBoxShadow As PictureBox
+    Friend WithEvents CheckBoxAutoColor As CheckBox
+    Friend WithEvents TextBoxPrecision As TextBox
+    Friend WithEvents LabelPrecision As Label
+    Friend WithEvents LabelMin As Label
+    Friend WithEvents LabelMax As Label
+    Friend WithEvents TextBoxBlueMin As TextBox
+    Friend WithEvents TextBoxBlueMax As TextBox
+End Class
