@@ -303,7 +303,7 @@ Partial Public Class FormMain
             ' image and is disabled, so a disabled box raises no Click to the shared handler.
             If File.Exists(ImageDataPathName & "\ImageData" & Bangou & ".png") Then
 
-                TempBitmap = New Bitmap(ImageDataPathName & "\ImageData" & Bangou & ".png")
+                TempBitmap = New Bitmap(IO.Path.GetFullPath(ImageDataPathName & "\ImageData" & Bangou & ".png"))
                 ' A Bitmap made from a path keeps that file locked while it lives, so the picture
                 ' is copied into a new Bitmap and the loaded one is disposed at once; the
                 ' PictureBox holds only the copy and the PNG stays free to be replaced.

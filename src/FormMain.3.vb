@@ -60,7 +60,7 @@ Partial Public Class FormMain
                         '***************************
                         DataBunkai(objectClasssMethodName)
 
-                        Dim pictureBoxImage01 As Bitmap = New Bitmap(ImageDataPathName & "\ImageData" & Bangou & ".png")
+                        Dim pictureBoxImage01 As Bitmap = New Bitmap(IO.Path.GetFullPath(ImageDataPathName & "\ImageData" & Bangou & ".png"))
                         ' Copying into a second Bitmap and disposing the one opened from file
                         ' releases the file lock. The same PNG can then be overwritten later by a
                         ' save or clear.
@@ -107,7 +107,7 @@ Partial Public Class FormMain
                         ' sets it again.
                         If OverlayFlag = True Then Exit For
 
-                        Dim pictureBoxImage01 As Bitmap = New Bitmap(ImageDataPathName & "\ImageData" & Bangou & ".png")
+                        Dim pictureBoxImage01 As Bitmap = New Bitmap(IO.Path.GetFullPath(ImageDataPathName & "\ImageData" & Bangou & ".png"))
                         Dim pictureBoxImage02 As Bitmap = New Bitmap(pictureBoxImage01)
                         pictureBoxImage01.Dispose()
                         PictureBoxArray(ArrayForindexPictureBox).Image = pictureBoxImage02
@@ -133,7 +133,7 @@ Partial Public Class FormMain
                         '***************************
                         DataBunkai(objectClasssMethodName)
 
-                        Dim pictureBoxImage01 As Bitmap = New Bitmap(ImageDataPathName & "\ImageData" & Bangou & ".png")
+                        Dim pictureBoxImage01 As Bitmap = New Bitmap(IO.Path.GetFullPath(ImageDataPathName & "\ImageData" & Bangou & ".png"))
                         Dim pictureBoxImage02 As Bitmap = New Bitmap(pictureBoxImage01)
                         pictureBoxImage01.Dispose()
                         PictureBoxGraph.Image = pictureBoxImage02
@@ -161,7 +161,7 @@ Partial Public Class FormMain
                         File.Copy(ImageDataPathName & "\ImageData" & Bangou & "_x.png", ImageDataPathName & "\ImageData" & Bangou & ".png", True)
                         ' The slot image has just been replaced by its blank "_x" copy. The copy
                         ' can overwrite the file only because earlier loads released their lock.
-                        Dim pictureBoxImage01 As Bitmap = New Bitmap(ImageDataPathName & "\ImageData" & Bangou & ".png")
+                        Dim pictureBoxImage01 As Bitmap = New Bitmap(IO.Path.GetFullPath(ImageDataPathName & "\ImageData" & Bangou & ".png"))
                         Dim pictureBoxImage02 As Bitmap = New Bitmap(pictureBoxImage01)
                         pictureBoxImage01.Dispose()
                         PictureBoxArray(ArrayForindexPictureBox).Image = pictureBoxImage02

@@ -85,7 +85,7 @@ Partial Public Class FormMain
         Clipboard.SetImage(bitObj)
         ' The image goes through the clipboard, so whatever the user had copied is replaced by the
         ' drawing. The PNG path is the folder, then "\", then the file name.
-        Clipboard.GetImage.Save(DirectoryPath & "\" & FileName, System.Drawing.Imaging.ImageFormat.Png)
+        Clipboard.GetImage.Save(IO.Path.GetFullPath(DirectoryPath & "\" & FileName), System.Drawing.Imaging.ImageFormat.Png)
 
         PictureBoxCamera.Visible = True
 
@@ -667,10 +667,10 @@ Partial Public Class FormMain
                 Me.BackColor = Color.FromKnownColor(KnownColor.Control)
                 PictureBoxSizeChangeRightTurquoise.Visible = True
                 PictureBoxSizeChangeRightTurquoise_Black.Visible = False
-                LabelValraRio.Visible = True
+                LabelAgencyFentevan.Visible = True
 
             Case FormMainWidthNormal
-                LabelValraRio.Visible = True
+                LabelAgencyFentevan.Visible = True
 
             ' Widths at or above full width are accepted only in full screen. Outside full screen
             ' the program ends.
@@ -697,7 +697,7 @@ Partial Public Class FormMain
                     PictureBoxGraph.Width = CanvasHalfSizeWidth * 2
                     PictureBoxGraph.Height = CanvasHalfSizeHeight * 2
 
-                    LabelValraRio.Visible = True
+                    LabelAgencyFentevan.Visible = True
                 Else
                     MsgBox("WindowsSizeMode Error!  Line 2194")
                     End
@@ -737,7 +737,7 @@ Partial Public Class FormMain
     ''' The log and data check boxes can only be switched on here. This file never switches them off
     ''' again.
     ''' </summary>
-    Private Sub LabelValraRio_DoubleClick(sender As Object, e As EventArgs) Handles LabelValraRio.DoubleClick
+    Private Sub LabelValraRio_DoubleClick(sender As Object, e As EventArgs) Handles LabelAgencyFentevan.DoubleClick
         '-------------------------------------------------------------------------------
         '　機能：ログ・データ出力チェックボックス有効化
         '　引数：なし

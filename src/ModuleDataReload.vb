@@ -48,7 +48,7 @@ Module ModuleDataReload
 
                 If File.Exists(ImageDataPathName & "\ImageData" & Bangou & ".png") = True Then
                     ' イメージデータを PictureBox に読み込む
-                    Dim bmp As New System.Drawing.Bitmap(ImageDataPathName & "\ImageData" & Bangou & ".png")
+                    Dim bmp As New System.Drawing.Bitmap(IO.Path.GetFullPath(ImageDataPathName & "\ImageData" & Bangou & ".png"))
                     ' Copying into a second bitmap and disposing the one opened from the file
                     ' releases the file lock a file-based bitmap holds, so the png can be
                     ' replaced later.

@@ -29,13 +29,13 @@ Module ModuleStartParameterAcquisition
 
                 ExecutePathFileName = CommandArgument
 
-                ' Requires a '\' in the path and a '.' in the file name. C:\Tools\App.exe gives
-                ' C:\Tools, App.exe and App.
+                ' Requires a '\' or '/' in the path and a '.' in the file name. C:\Tools\App.exe
+                ' gives C:\Tools, App.exe and App; /tools/App.exe gives /tools, App.exe and App.
                 ExecutePathName = Left(ExecutePathFileName,
-                                       InStrRev(ExecutePathFileName, "\", -1, CompareMethod.Binary) - 1)
+                                       Math.Max(InStrRev(ExecutePathFileName, "\", -1, CompareMethod.Binary), InStrRev(ExecutePathFileName, "/", -1, CompareMethod.Binary)) - 1)
 
                 ExecuteFileName = Right(ExecutePathFileName,
-                                         Len(ExecutePathFileName) - InStrRev(ExecutePathFileName, "\", -1, CompareMethod.Binary))
+                                         Len(ExecutePathFileName) - Math.Max(InStrRev(ExecutePathFileName, "\", -1, CompareMethod.Binary), InStrRev(ExecutePathFileName, "/", -1, CompareMethod.Binary)))
 
                 ExecuteBaseName = Left(ExecuteFileName,
                                        InStrRev(ExecuteFileName, ".", -1, CompareMethod.Binary) - 1)
