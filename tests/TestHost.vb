@@ -1,0 +1,80 @@
+Imports System.Threading
+Imports Xunit.Runners
+
+''' <summary>
+''' Test host. Starts the program the way its exe does (My.MyApplication.Main, here with no
+''' command-line arguments) on a UI thread, then runs this assembly's xunit tests against the
+''' FormMain it shows and prints "N passed, N failed".
+''' </summary>
+Module TestHost
+
+    Public Form As Global.AsHypoTrochoidGraph.FormMain
+    Public ReadOnly Here As String = AppDomain.CurrentDomain.BaseDirectory
+    ''' <summary>The program looks for its data folder under the running exe's base name.</summary>
+    Public ReadOnly DataFolder As String = Path.Combine(Here, "AsHypoTrochoidGraph.Tests_ImageData")
+
+    Function Main() As Integer
+        If Directory.Exists(DataFolder) Then Directory.Delete(DataFolder, True)
+        Directory.CreateDirectory(DataFolder)
+        For Each FileName In Directory.GetFiles(Path.Combine(Here, "AsHypoTrochoidGraph_ImageData"))
+            File.Copy(FileName, Path.Combine(DataFolder, Path.GetFileName(FileName)))
+        Next
+        ' Each sample picture gets its own mark, so a test can tell it in its slot.
+        For i = 0 To 9
+            SavePng(Path.Combine(DataFolder, "ImageData0" & i & "_Sample.png"), SampleMark(i))
+        Next
+
+        Dim UiThread As New Thread(Sub() Global.AsHypoTrochoidGraph.My.MyApplication.Main(New String() {}))
+        UiThread.SetApartmentState(ApartmentState.STA)
+        UiThread.Start()
+        Do While Application.OpenForms.Count = 0
+            Thread.Sleep(100)
+        Loop
+        Form = CType(Application.OpenForms(0), Global.AsHypoTrochoidGraph.FormMain)
+        ' Returns once FormMain_Load has finished on the UI thread.
+        Form.Invoke(New MethodInvoker(Sub()
+                                      End Sub))
+
+        Dim Passed, Failed As Integer
+        Dim Finished As New ManualResetEvent(False)
+        Using Runner = AssemblyRunner.WithoutAppDomain(Reflection.Assembly.GetExecutingAssembly().Location)
+            Runner.OnTestPassed = Sub(Info) Interlocked.Increment(Passed)
+            Runner.OnTestFailed = Sub(Info)
+                                      Interlocked.Increment(Failed)
+                                      Console.WriteLine("FAIL " & Info.TestDisplayName & ": " & Info.ExceptionMessage & vbLf & Info.ExceptionStackTrace)
+                                  End Sub
+            Runner.OnExecutionComplete = Sub(Info) Finished.Set()
+            Runner.Start(parallel:=False)
+            Finished.WaitOne()
+            Do While Runner.Status <> AssemblyRunnerStatus.Idle
+                Thread.Sleep(100)
+            Loop
+        End Using
+        Console.WriteLine(Passed & " passed, " & Failed & " failed")
+        Ui(Sub() Form.Close())
+        UiThread.Join(10000)
+        Return If(Failed = 0 AndAlso Passed > 0, 0, 1)
+    End Function
+
+    ''' <summary>Runs Action on the form's UI thread and waits for it.</summary>
+    Public Sub Ui(Action As Action)
+        Form.Invoke(Action)
+    End Sub
+
+    ''' <summary>Raises a control's Click (or DoubleClick) event as a mouse click does.</summary>
+    Public Sub ClickOn(Target As Control, Optional EventName As String = "OnClick")
+        GetType(Control).GetMethod(EventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
+    End Sub
+
+    Public Function SampleMark(i As Integer) As Color
+        Return Color.FromArgb(255, 10 + i * 20, 200, 30)
+    End Function
+
+    Public Sub SavePng(FileName As String, Mark As Color)
+        Using Picture As New Bitmap(80, 80)
+            Picture.SetPixel(0, 0, Mark)
+            Picture.Save(FileName, Imaging.ImageFormat.Png)
+        End Using
+    End Sub
+
+End Module
