@@ -1,0 +1,101 @@
+Public Class DrawingTests
+
+    ''' <summary>Types the five drawing values and sets the check boxes a drawing test needs.</summary>
+    Friend Shared Sub TypeValues(Rc As String, Rm As String, Rd As String, DrawStep As String, Count As String)
+        Form.RadioButtonFavoriteCancel.Checked = True
+        Form.RadioButtonCancel.Checked = True
+        Form.CheckBoxInversion.Checked = False
+        Form.CheckBoxConvergenceStop.Checked = False
+        Form.TextBoxRc.Text = Rc
+        Form.TextBoxRm.Text = Rm
+        Form.TextBoxRd.Text = Rd
+        Form.TextBoxStep.Text = DrawStep
+        Form.TextBoxCount.Text = Count
+    End Sub
+
+    ''' <summary>The canvas point of drawing count N, as the hypotrochoid formula places it.</summary>
+    Friend Shared Function CurvePoint(Rc As Double, Rm As Double, Rd As Double, DrawStep As Double, N As Integer) As Point
+        Dim S As Double = (CSng(DrawStep) * N) Mod 360
+        Dim X As Integer = CInt((Rc - Rm) * Math.Cos(S) + Rd * Math.Cos(((Rc - Rm) / Rm) * S))
+        Dim Y As Integer = CInt((Rc - Rm) * Math.Sin(S) - Rd * Math.Sin(((Rc - Rm) / Rm) * S))
+        Return New Point(401 + X, 401 + Y)
+    End Function
+
+    ''' <summary>True when the 2 x 2 dot drawn at P holds the colour.</summary>
+    Friend Shared Function DotHas(P As Point, Expected As Color) As Boolean
+        Dim Canvas = CType(Form.PictureBoxGraph.Image, Bitmap)
+        For dx = 0 To 1
+            For dy = 0 To 1
+                If Canvas.GetPixel(P.X + dx, P.Y + dy).ToArgb() = Expected.ToArgb() Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub StartDrawsTheCurveInTheChosenColour()
+        Ui(Sub()
+               TypeValues("100", "60", "100", "0.1", "300")
+               Form.RadioButtonColor3.Checked = True
+               Form.ButtonStart.PerformClick()
+               For Each N In {1, 77, 150, 300}
+                   Assert.True(DotHas(CurvePoint(100, 60, 100, 0.1, N), Color.Blue), "point " & N)
+               Next
+               Assert.Equal(Color.White.ToArgb(), CType(Form.PictureBoxGraph.Image, Bitmap).GetPixel(20, 20).ToArgb())
+               Assert.Equal("301", Form.LabelRemain.Text)
+               Assert.EndsWith(" Sec", Form.LabelTickCount.Text)
+               Assert.True(Form.ButtonStart.Enabled)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CustomColourWithAutoColourStepsTheRedChannel()
+        Ui(Sub()
+               TypeValues("100", "60", "100", "0.1", "300")
+               Form.RadioButtonColorCustom.Checked = True
+               Form.CheckBoxAutoColor.Checked = True
+               Form.TextBoxAlpha.Text = "255"
+               Form.TextBoxRedMin.Text = "0" : Form.TextBoxGreenMin.Text = "0" : Form.TextBoxBlueMin.Text = "0"
+               Form.TextBoxRedMax.Text = "207" : Form.TextBoxGreenMax.Text = "207" : Form.TextBoxBlueMax.Text = "207"
+               Form.TextBoxColorChangeStep.Text = "2"
+               Form.ButtonStart.PerformClick()
+               ' 150 colour changes: the first sets the minimum, the other 149 raise red by one.
+               Assert.Equal("149", Form.TextBoxRed.Text)
+               Assert.True(DotHas(CurvePoint(100, 60, 100, 0.1, 300), Color.FromArgb(255, 149, 0, 0)))
+               Assert.True(DotHas(CurvePoint(100, 60, 100, 0.1, 101), Color.FromArgb(255, 49, 0, 0)))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConvergenceStopEndsTheRunWhenTheCurveCloses()
+        Ui(Sub()
+               TypeValues("100", "60", "100", "0.01", "5000")
+               Form.CheckBoxConvergenceStop.Checked = True
+               Form.TextBoxPrecision.Text = "0"
+               Form.TextBoxDrawCountPass.Text = "1000"
+               Form.ButtonStart.PerformClick()
+               Dim StopPoint = Val(Form.LabelRemain.Text)
+               Assert.InRange(StopPoint, 1001, 4999)
+               Assert.Equal("Convergence stop " & StopPoint, Form.CheckBoxConvergenceStop.Text)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InversionDrawsOnBlackAndClearBlanksTheCanvas()
+        Ui(Sub()
+               TypeValues("100", "60", "100", "0.1", "100")
+               Form.RadioButtonColor5.Checked = True
+               Form.CheckBoxInversion.Checked = True
+               Form.ButtonStart.PerformClick()
+               Assert.Equal(Color.Black.ToArgb(), CType(Form.PictureBoxGraph.Image, Bitmap).GetPixel(20, 20).ToArgb())
+               Assert.True(DotHas(CurvePoint(100, 60, 100, 0.1, 50), Color.Yellow))
+               Form.CheckBoxInversion.Checked = False
+               Form.ButtonClear.PerformClick()
+               Dim Canvas = CType(Form.PictureBoxGraph.Image, Bitmap)
+               Assert.Equal(Color.White.ToArgb(), Canvas.GetPixel(20, 20).ToArgb())
+               Dim P = CurvePoint(100, 60, 100, 0.1, 50)
+               Assert.Equal(Color.White.ToArgb(), Canvas.GetPixel(P.X, P.Y).ToArgb())
+           End Sub)
+    End Sub
+
+End Class
