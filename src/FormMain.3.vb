@@ -336,10 +336,10 @@ Partial Public Class FormMain
             CheckBoxConvergenceStop.ForeColor = Color.FromKnownColor(KnownColor.ControlText)
             CheckBoxConvergenceStop.Text = "Convergence stop"
 
-            Dim X00 As Integer = 0
-            Dim Y00 As Integer = 0
-            Dim X1 As Integer = 0
-            Dim Y1 As Integer = 0
+            Dim X00 As Double = 0.0
+            Dim Y00 As Double = 0.0
+            Dim X1 As Double = 0.0
+            Dim Y1 As Double = 0.0
             Dim X2Before As Double = 0.0
             Dim Y2Before As Double = 0.0
             Dim X0Before As Double = 0.0

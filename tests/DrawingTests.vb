@@ -66,16 +66,19 @@ Public Class DrawingTests
            End Sub)
     End Sub
 
-    <Fact>
-    Public Sub ConvergenceStopEndsTheRunWhenTheCurveCloses()
+    <Theory>
+    <InlineData("0")>
+    <InlineData("1")>
+    Public Sub ConvergenceStopEndsTheRunWhenTheCurveCloses(Precision As String)
         Ui(Sub()
                TypeValues("100", "60", "100", "0.01", "5000")
                Form.CheckBoxConvergenceStop.Checked = True
-               Form.TextBoxPrecision.Text = "0"
+               Form.TextBoxPrecision.Text = Precision
                Form.TextBoxDrawCountPass.Text = "1000"
                Form.ButtonStart.PerformClick()
                Dim StopPoint = Val(Form.LabelRemain.Text)
-               Assert.InRange(StopPoint, 1001, 4999)
+               ' The curve comes back to its start after S = 6 pi, near point 1886.
+               Assert.InRange(StopPoint, 1001, 1999)
                Assert.Equal("Convergence stop " & StopPoint, Form.CheckBoxConvergenceStop.Text)
            End Sub)
     End Sub

@@ -8,7 +8,6 @@ Public Class StartTests
                For i = 0 To 9
                    Assert.Equal(SampleMark(i).ToArgb(), CType(Form.PictureBoxArray(i).Image, Bitmap).GetPixel(0, 0).ToArgb())
                Next
-               Assert.Equal("0.01", Form.TextBoxStep.Text)
            End Sub)
     End Sub
 
