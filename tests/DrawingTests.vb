@@ -6,6 +6,10 @@ Public Class DrawingTests
         Form.RadioButtonCancel.Checked = True
         Form.CheckBoxInversion.Checked = False
         Form.CheckBoxConvergenceStop.Checked = False
+        ' Typed anew, as a user retypes them, so that Start is offered again.
+        For Each Box In {Form.TextBoxRc, Form.TextBoxRm, Form.TextBoxRd, Form.TextBoxStep, Form.TextBoxCount}
+            Box.Text = ""
+        Next
         Form.TextBoxRc.Text = Rc
         Form.TextBoxRm.Text = Rm
         Form.TextBoxRd.Text = Rd
