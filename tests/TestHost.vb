@@ -1,4 +1,5 @@
 Imports System.Threading
+Imports System.Threading.Tasks
 Imports Xunit.Runners
 
 ''' <summary>
@@ -60,6 +61,33 @@ Module TestHost
     Public Sub Ui(Action As Action)
         Form.Invoke(Action)
     End Sub
+
+    ''' <summary>
+    ''' Starts Action on the UI thread without waiting, so that a test can watch the form while it
+    ''' runs; the task ends with Action, or with its exception.
+    ''' </summary>
+    Public Function Begin(Action As Action) As Task
+        Dim Source As New TaskCompletionSource(Of Boolean)
+        Form.BeginInvoke(New MethodInvoker(Sub()
+                                               Try
+                                                   Action()
+                                                   Source.SetResult(True)
+                                               Catch Failure As Exception
+                                                   Source.SetException(Failure)
+                                               End Try
+                                           End Sub))
+        Return Source.Task
+    End Function
+
+    ''' <summary>Waits up to Seconds for Condition, read from the test's own thread.</summary>
+    Public Function WaitFor(Condition As Func(Of Boolean), Seconds As Integer) As Boolean
+        Dim Limit = Date.Now.AddSeconds(Seconds)
+        Do Until Condition()
+            If Date.Now > Limit Then Return False
+            Thread.Sleep(50)
+        Loop
+        Return True
+    End Function
 
     ''' <summary>Raises a control's Click (or DoubleClick) event as a mouse click does.</summary>
     Public Sub ClickOn(Target As Control, Optional EventName As String = "OnClick")

@@ -1,0 +1,59 @@
+Imports AsHypoTrochoidGraph
+
+Public Class AutoValueTests
+
+    <Fact>
+    Public Sub ChoosingARadiusFillsTheRangeAndCancelGivesStartBack()
+        Ui(Sub()
+               DrawingTests.TypeValues("120", "45", "70", "0.1", "300")
+               Form.RadioButtonRc.Checked = True
+               Assert.Equal("120", Form.TextBoxAutoValueStart.Text)
+               Assert.Equal("60", Form.TextBoxAutoValueEnd.Text)
+               Assert.Equal("-6", Form.TextBoxAutoValueStep.Text)
+               Assert.Equal("2147483647", Form.TextBoxCount.Text)
+               Assert.False(Form.ButtonStart.Enabled)
+               Assert.True(Form.ButtonAutoValueRun.Enabled)
+               Form.RadioButtonCancel.Checked = True
+               Assert.True(Form.ButtonStart.Enabled)
+               Assert.False(Form.ButtonAutoValueRun.Enabled)
+               ' A mode with an empty radius falls back to Cancel, with Start off.
+               Form.TextBoxRd.Text = ""
+               Form.RadioButtonRm.Checked = True
+               Assert.True(Form.RadioButtonCancel.Checked)
+               Assert.False(Form.ButtonStart.Enabled)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AutoValueRunDrawsEachValueWithAShotAndPutsTheRadiusBack()
+        Dim Desktop = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")
+        Dim Bar = ""
+        Ui(Sub()
+               DrawingTests.TypeValues("100", "61", "100", "0.1", "300")
+               Form.RadioButtonColor1.Checked = True
+               Form.RadioButtonRm.Checked = True
+               Form.TextBoxCount.Text = "300"
+               Form.TextBoxAutoValueStart.Text = "61"
+               Form.TextBoxAutoValueEnd.Text = "41"
+               Form.TextBoxAutoValueStep.Text = "-10"
+               Form.CheckBoxAutoValueCamera.Checked = True
+               Form.CheckBoxAutoValueRepeat.Checked = False
+               Bar = FunctionProgressGraph.FuncProgressGraph("Test", "3")
+           End Sub)
+        Dim Run = Begin(Sub() Form.ButtonAutoValueRun.PerformClick())
+        Assert.True(WaitFor(Function() Form.Text.EndsWith(Bar), 20))
+        Assert.True(Run.Wait(60000))
+        Ui(Sub()
+               Assert.Equal("61", Form.TextBoxRm.Text)
+               Assert.True(Form.RadioButtonCancel.Checked)
+               Assert.False(Form.CheckBoxAutoValueCamera.Enabled)
+               ' The last value drawn was Rm 41.
+               Assert.True(DrawingTests.DotHas(DrawingTests.CurvePoint(100, 41, 100, 0.1, 300), Color.Red))
+               Form.CheckBoxAutoValueCamera.Checked = False
+           End Sub)
+        For Each Value In {"61", "51", "41"}
+            Assert.Single(Directory.GetFiles(Desktop, "AsHypoTrochoidGraph 100_*_100 * Rm_" & Value & ".png"))
+        Next
+    End Sub
+
+End Class
