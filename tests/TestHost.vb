@@ -89,9 +89,9 @@ Module TestHost
         Return True
     End Function
 
-    ''' <summary>Raises a control's Click (or DoubleClick) event as a mouse click does.</summary>
+    ''' <summary>Raises a control's Click event, or another one named by its On method, as the user does.</summary>
     Public Sub ClickOn(Target As Control, Optional EventName As String = "OnClick")
-        GetType(Control).GetMethod(EventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
+        Target.GetType().GetMethod(EventName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
     End Sub
 
     Public Function SampleMark(i As Integer) As Color
