@@ -56,4 +56,34 @@ Public Class AutoValueTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub RepeatRunsTheSweepAgainWithShotsOnlyInTheFirstPass()
+        Dim Desktop = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")
+        Dim Drawn As New List(Of String)
+        Dim Record As EventHandler = Sub() Drawn.Add(Form.TextBoxRd.Text)
+        Ui(Sub()
+               DrawingTests.TypeValues("100", "60", "77", "0.1", "300")
+               Form.RadioButtonRd.Checked = True
+               Form.TextBoxCount.Text = "100"
+               Form.TextBoxAutoValueStart.Text = "77"
+               Form.TextBoxAutoValueEnd.Text = "67"
+               Form.TextBoxAutoValueStep.Text = "-10"
+               Form.CheckBoxAutoValueCamera.Checked = True
+               Form.CheckBoxAutoValueRepeat.Checked = True
+               AddHandler Form.TextBoxRd.TextChanged, Record
+           End Sub)
+        Dim Run = Begin(Sub() Form.ButtonAutoValueRun.PerformClick())
+        ' Repeat is turned off during the second pass, which then ends the run.
+        Assert.True(WaitFor(Function() Drawn.Count >= 3, 30))
+        Form.BeginInvoke(New MethodInvoker(Sub() Form.CheckBoxAutoValueRepeat.Checked = False))
+        Assert.True(Run.Wait(30000))
+        Ui(Sub()
+               RemoveHandler Form.TextBoxRd.TextChanged, Record
+               Form.CheckBoxAutoValueCamera.Checked = False
+           End Sub)
+        ' Rd starts at 77, so the first value changes no text: 67, then 77 and 67 again, then Rd put back.
+        Assert.Equal({"67", "77", "67", "77"}, Drawn)
+        Assert.Equal(2, Directory.GetFiles(Desktop, "AsHypoTrochoidGraph 100_60_* * Rd_*.png").Length)
+    End Sub
+
 End Class

@@ -105,4 +105,40 @@ Public Class DrawingTests
            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub StopEndsTheDrawingEarly()
+        Ui(Sub()
+               TypeValues("100", "60", "100", "0.01", "2000000")
+               Form.CheckBoxRefresh.Checked = True
+           End Sub)
+        Dim Run = Begin(Sub() Form.ButtonStart.PerformClick())
+        Assert.True(WaitFor(Function() Form.LabelRemain.Text <> "" AndAlso Val(Form.LabelRemain.Text) < 1999000, 20))
+        Form.BeginInvoke(New MethodInvoker(Sub() Form.ButtonStop.PerformClick()))
+        Assert.True(Run.Wait(20000))
+        Ui(Sub()
+               Assert.True(Form.ButtonStart.Enabled)
+               Assert.False(Form.ButtonStop.Enabled)
+               Assert.InRange(Val(Form.LabelRemain.Text), 1, 1999999)
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FullScreenDrawsOnTheWholeWorkingAreaWithTheHeightAdjustment()
+        Ui(Sub()
+               TypeValues("100", "60", "100", "0.1", "100")
+               Form.CheckBoxFullScreen.Checked = True
+               Form.TextBoxAdjust.Text = "10"
+               Form.ButtonStart.PerformClick()
+               Dim Area = Screen.GetWorkingArea(Form)
+               Assert.Equal(New Size(2 * CInt((Area.Width - 24) / 2), 2 * CInt((Area.Height - 88 + 10) / 2)), Form.PictureBoxGraph.Size)
+               Assert.Equal(Form.PictureBoxGraph.Size, Form.PictureBoxGraph.Image.Size)
+               Assert.False(Form.LabelAgencyFentevan.Visible)
+               Form.Width = Form.FormMainWidthFull
+               ClickOn(Form.PictureBoxSizeChangeRightTurquoise)
+               Assert.Equal(New Size(802, 802), Form.PictureBoxGraph.Size)
+               Form.CheckBoxFullScreen.Checked = False
+               Form.TextBoxAdjust.Text = "0"
+           End Sub)
+    End Sub
+
 End Class

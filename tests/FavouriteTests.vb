@@ -166,6 +166,36 @@ Public Class FavouriteTests
         Using Shot As New Bitmap(Shots(0))
             Assert.Equal(New Size(800, 800), Shot.Size)
         End Using
+        ' Where the desktop holds a HypoTrochoidGraph_DrawData folder, the shots go there.
+        Dim DrawData = Directory.CreateDirectory(Path.Combine(Desktop, "HypoTrochoidGraph_DrawData")).FullName
+        Try
+            Ui(Sub() ClickOn(Form.PictureBoxCamera))
+            Assert.Single(Directory.GetFiles(DrawData, "AsHypoTrochoidGraph 120_45_70 *.png"))
+        Finally
+            Directory.Delete(DrawData, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClickingTheFirstOverlaySlotAgainRepeatsUntilStop()
+        Ui(Sub()
+               Settings("DrawData17") = DrawData("100 , 60 , 100", 1)
+               Form.RadioButtonOverlay.Checked = True
+               ClickOn(Form.PictureBox17)
+               ClickOn(Form.PictureBox17)
+               Assert.Equal(" Repeat : Overlay number = 17", Form.TextBoxOverlay.Text)
+           End Sub)
+        Dim Passes = 0
+        Dim Count As EventHandler = Sub() If Form.LabelRemain.Text = "301" Then Passes += 1
+        Ui(Sub() AddHandler Form.LabelRemain.TextChanged, Count)
+        Dim Run = Begin(Sub() Form.ButtonStart.PerformClick())
+        Assert.True(WaitFor(Function() Passes >= 2, 30))
+        Form.BeginInvoke(New MethodInvoker(Sub() Form.ButtonStop.PerformClick()))
+        Assert.True(Run.Wait(30000))
+        Ui(Sub()
+               RemoveHandler Form.LabelRemain.TextChanged, Count
+               Form.RadioButtonFavoriteCancel.Checked = True
+           End Sub)
     End Sub
 
 End Class

@@ -51,9 +51,15 @@ Module TestHost
                 Thread.Sleep(100)
             Loop
         End Using
+        ' Close ends the program: My.Application.Run returns on the UI thread.
+        Ui(Sub() Form.ButtonClose.PerformClick())
+        If UiThread.Join(20000) Then
+            Passed += 1
+        Else
+            Failed += 1
+            Console.WriteLine("FAIL Close did not end the program")
+        End If
         Console.WriteLine(Passed & " passed, " & Failed & " failed")
-        Ui(Sub() Form.Close())
-        UiThread.Join(10000)
         Return If(Failed = 0 AndAlso Passed > 0, 0, 1)
     End Function
 

@@ -3,16 +3,26 @@ Public Class WindowTests
     <Fact>
     Public Sub AutoWidthNarrowsTheFormWhileDrawingAndGivesItBack()
         Dim Widths As New List(Of Integer)
+        Dim Drawing As New Stopwatch()
         Ui(Sub()
                DrawingTests.TypeValues("100", "60", "100", "0.1", "100")
                Form.CheckBoxAutoWidth.Checked = True
+               Form.RadioButtonCursorPointerUnused.Checked = True
+               Form.CheckBoxRefresh.Checked = True
+               Form.TextBoxRefreshSpan.Text = "20"
+               Form.TextBoxWaitTime.Text = "200"
                Dim Record As EventHandler = Sub() Widths.Add(Form.Width)
                AddHandler Form.Resize, Record
+               Drawing.Start()
                Form.ButtonStart.PerformClick()
+               Drawing.Stop()
                RemoveHandler Form.Resize, Record
+               Form.TextBoxWaitTime.Text = "0"
            End Sub)
         Assert.Equal({840, 1420}, Widths.Distinct())
         Assert.Equal(1420, Widths.Last())
+        ' The wait time is slept at each of the five refreshes.
+        Assert.InRange(Drawing.ElapsedMilliseconds, 1000, 10000)
     End Sub
 
     <Fact>
