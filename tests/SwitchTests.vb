@@ -14,19 +14,19 @@ Public Class SwitchTests
         Return Home
     End Function
 
-    Private Shared Function StartProgram(Home As String, Switches As String) As Process
+    Private Shared Function StartProgram(Home As String, Switches As String) As Diagnostics.Process
         Dim Info As New ProcessStartInfo("mono", """" & ProgramPath & """ " & Switches) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Info.EnvironmentVariables("HOME") = Home
         Info.EnvironmentVariables("UserProfile") = Home
         Info.EnvironmentVariables("XDG_DESKTOP_DIR") = Path.Combine(Home, "DeskTop")
-        Dim Program = Process.Start(Info)
+        Dim Program = Diagnostics.Process.Start(Info)
         Program.BeginOutputReadLine()
         Program.BeginErrorReadLine()
         Return Program
     End Function
 
-    Private Shared Sub EndProgram(Program As Process)
+    Private Shared Sub EndProgram(Program As Diagnostics.Process)
         If Not Program.HasExited Then Program.Kill()
         Program.WaitForExit()
     End Sub
@@ -104,6 +104,23 @@ Public Class SwitchTests
             Assert.Empty(Directory.GetFiles(Path.Combine(Home, "DeskTop")))
         Finally
             EndProgram(Program)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ASecondCopyStopsAtItsMessageWhileTheFirstRuns()
+        Dim First = StartProgram(NewHome(), "")
+        Dim SecondHome = NewHome()
+        Dim Second As Diagnostics.Process = Nothing
+        Try
+            Threading.Thread.Sleep(3000)
+            Second = StartProgram(SecondHome, "")
+            Threading.Thread.Sleep(8000)
+            Assert.False(Second.HasExited)
+            Assert.Equal("", Saved(SecondHome, "UseStartDate"))
+        Finally
+            EndProgram(First)
+            If Second IsNot Nothing Then EndProgram(Second)
         End Try
     End Sub
 

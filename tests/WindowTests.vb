@@ -57,7 +57,7 @@ Public Class WindowTests
                Assert.True(Form.CheckBoxLogOut.Enabled)
                Assert.True(Form.CheckBoxDataOut.Enabled)
            End Sub)
-        Process.Start("xdotool", "keydown shift ctrl alt").WaitForExit()
+        Diagnostics.Process.Start("xdotool", "keydown shift ctrl alt").WaitForExit()
         Try
             Ui(Sub()
                    Application.DoEvents()
@@ -70,7 +70,7 @@ Public Class WindowTests
                    Assert.Equal(Color.SkyBlue, Form.ButtonClose.BackColor)
                End Sub)
         Finally
-            Process.Start("xdotool", "keyup shift ctrl alt").WaitForExit()
+            Diagnostics.Process.Start("xdotool", "keyup shift ctrl alt").WaitForExit()
         End Try
     End Sub
 
