@@ -62,6 +62,9 @@ Public Class SwitchTests
         Dim Program = StartProgram(Home, "/DSNC /F ?Admin /LogOut /DebugOut /DataOut /Cursor=" & CursorFile & " /Pointer=" & Pointer)
         Try
             Assert.True(CameUp(Home))
+            ' The string defaults are kept through the saves of a first start.
+            Assert.Equal("0.01", Saved(Home, "DrawStep"))
+            Assert.Equal("Pen", Saved(Home, "CursorPointerName"))
             Assert.Equal("300", Saved(Home, "FormMain_Left"))
             Assert.Equal("300", Saved(Home, "FormMain_Top"))
             Dim Log = File.ReadAllText(Directory.GetFiles(Path.Combine(Home, "DeskTop"), "AsHypoTrochoidGraph *LogOut.txt").Single())
