@@ -15,15 +15,16 @@ Friend Class Process
         If Not IO.Directory.Exists("/proc") Then Return System.Diagnostics.Process.GetProcessesByName(ProcessName)
         Dim Found As New List(Of System.Diagnostics.Process)
         For Each Candidate In System.Diagnostics.Process.GetProcesses()
-            Dim ProgramName As String = ""
             Try
                 ' The first argument after the runtime's own options is the program it runs.
+                Dim ProgramName As String = ""
                 If Candidate.ProcessName.StartsWith("mono") Then
                     ProgramName = IO.File.ReadAllText("/proc/" & Candidate.Id & "/cmdline").Split(ChrW(0)).Skip(1).FirstOrDefault(Function(Argument) Not Argument.StartsWith("-"))
                 End If
+                If Candidate.ProcessName = ProcessName OrElse IO.Path.GetFileNameWithoutExtension(If(ProgramName, "")) = ProcessName Then Found.Add(Candidate)
             Catch Gone As Exception
+                ' A process that ended meanwhile is no copy.
             End Try
-            If Candidate.ProcessName = ProcessName OrElse IO.Path.GetFileNameWithoutExtension(If(ProgramName, "")) = ProcessName Then Found.Add(Candidate)
         Next
         Return Found.ToArray()
     End Function
