@@ -465,11 +465,10 @@ Partial Public Class FormMain
                     Case RadioButtonColor6.Checked
                         g.DrawEllipse(LineColor6, CanvasHalfSizeWidth + X, CanvasHalfSizeHeight + Y, 1, 1)
                     Case RadioButtonColorCustom.Checked
-                        ' Each colour phase ends only when a channel equals its Max or Min
-                        ' exactly. So every Min must be below its Max, or the channel runs past
-                        ' the bound until Color.FromArgb throws outside 0 to 255. With Min 0, Max
-                        ' 255 and ChangeColorStep 1, one full cycle takes 1 + 6 × 255 = 1531
-                        ' points.
+                        ' Each colour phase steps one channel towards its Max or Min and ends
+                        ' when it gets there, so a channel whose Min is at or above its Max stays
+                        ' at its Min, and no channel passes its bounds. With Min 0, Max 255 and
+                        ' ChangeColorStep 1, one full cycle takes 1 + 6 × 255 = 1531 points.
                         If CheckBoxAutoColor.Checked = True And DrawCount Mod ChangeColorStep = 0 Then
                             Select Case ColorChangePattarn
                                 Case 0
@@ -478,33 +477,33 @@ Partial Public Class FormMain
                                     BlueP = Val(TextBoxBlueMin.Text)
                                     ColorChangePattarn = 1
                                 Case 1
-                                    RedP = RedP + 1
-                                    If RedP = Val(TextBoxRedMax.Text) Then
+                                    If RedP < Val(TextBoxRedMax.Text) Then RedP = RedP + 1
+                                    If RedP >= Val(TextBoxRedMax.Text) Then
                                         ColorChangePattarn = 2
                                     End If
                                 Case 2
-                                    GreenP = GreenP + 1
-                                    If GreenP = Val(TextBoxGreenMax.Text) Then
+                                    If GreenP < Val(TextBoxGreenMax.Text) Then GreenP = GreenP + 1
+                                    If GreenP >= Val(TextBoxGreenMax.Text) Then
                                         ColorChangePattarn = 3
                                     End If
                                 Case 3
-                                    BlueP = BlueP + 1
-                                    If BlueP = Val(TextBoxBlueMax.Text) Then
+                                    If BlueP < Val(TextBoxBlueMax.Text) Then BlueP = BlueP + 1
+                                    If BlueP >= Val(TextBoxBlueMax.Text) Then
                                         ColorChangePattarn = 4
                                     End If
                                 Case 4
-                                    RedP = RedP - 1
-                                    If RedP = Val(TextBoxRedMin.Text) Then
+                                    If RedP > Val(TextBoxRedMin.Text) Then RedP = RedP - 1
+                                    If RedP <= Val(TextBoxRedMin.Text) Then
                                         ColorChangePattarn = 5
                                     End If
                                 Case 5
-                                    GreenP = GreenP - 1
-                                    If GreenP = Val(TextBoxGreenMin.Text) Then
+                                    If GreenP > Val(TextBoxGreenMin.Text) Then GreenP = GreenP - 1
+                                    If GreenP <= Val(TextBoxGreenMin.Text) Then
                                         ColorChangePattarn = 6
                                     End If
                                 Case 6
-                                    BlueP = BlueP - 1
-                                    If BlueP = Val(TextBoxBlueMin.Text) Then
+                                    If BlueP > Val(TextBoxBlueMin.Text) Then BlueP = BlueP - 1
+                                    If BlueP <= Val(TextBoxBlueMin.Text) Then
                                         ColorChangePattarn = 0
                                     End If
                             End Select
@@ -513,11 +512,13 @@ Partial Public Class FormMain
                             TextBoxBlue.Text = BlueP.ToString
                             Dim PenCustomColor As Pen = New Pen(Color.FromArgb(AlphaP, RedP, GreenP, BlueP), 1)
                             g.DrawEllipse(PenCustomColor, CanvasHalfSizeWidth + X, CanvasHalfSizeHeight + Y, 1, 1)
+                            PenCustomColor.Dispose()
                             RadioButtonColorCustom.BackColor = Color.FromArgb(Val(TextBoxAlpha.Text), Val(TextBoxRed.Text), Val(TextBoxGreen.Text), Val(TextBoxBlue.Text))
 
                         Else
                             Dim PenCustomColor As Pen = New Pen(Color.FromArgb(AlphaP, RedP, GreenP, BlueP), 1)
                             g.DrawEllipse(PenCustomColor, CanvasHalfSizeWidth + X, CanvasHalfSizeHeight + Y, 1, 1)
+                            PenCustomColor.Dispose()
                         End If
                     Case Else
                         g.DrawEllipse(CirclePen, CanvasHalfSizeWidth + X, CanvasHalfSizeHeight + Y, 1, 1)
@@ -551,8 +552,8 @@ Partial Public Class FormMain
                     End If
 
                     ' A stop request is honoured only on the last overlay pass or outside overlay
-                    ' mode. Exit Sub skips g.Dispose and the closing timing, so the buttons are
-                    ' restored here.
+                    ' mode. Exit Sub skips the closing timing, so the graphics is released and the
+                    ' buttons are restored here.
                     If OverlayFlag = False Or OverlayRepeat = OverlayArrayMax Then
                         If StopFlag = True Then
                             LogDebugOut(objectClasssMethodName, "If Not OverlayFlag Or Kurikaeshi = KurikaeshiMax Then")
@@ -566,6 +567,7 @@ Partial Public Class FormMain
                             ButtonAutoValueRun.BackColor = Color.FromKnownColor(KnownColor.Control)
                             ButtonClose.Select()
                             LogDebugOut(objectClasssMethodName, "Line 942  Exit Sub 'Exit Sub " & ChrW(&H25CF))
+                            g.Dispose()
                             Exit Sub
                         End If
                     End If

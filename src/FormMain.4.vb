@@ -110,13 +110,13 @@ Partial Public Class FormMain
         End If
 
         ' The normal width comes back only after an auto width run that is not an auto value run;
-        ' in every other case the wait time and auto width controls are enabled again.
+        ' in every other case the auto width check box is enabled again and the wait time follows it.
         If AutoWidthFlag And Not AutoValueRunFLag Then
             Width = FormMainWidthNormal                                     ' 正常幅スクロールボタン表示
         Else
             CheckBoxAutoWidth.Enabled = True
-            LabelWaitTime.Enabled = True
-            TextBoxWaitTime.Enabled = True
+            LabelWaitTime.Enabled = AutoWidthFlag
+            TextBoxWaitTime.Enabled = AutoWidthFlag
         End If
 
         If OverlayFlag Then
@@ -604,7 +604,9 @@ Partial Public Class FormMain
 
     ' ============================================================================================================================
     Private Sub TextBoxAlpha_Leave(sender As Object, e As EventArgs) Handles TextBoxAlpha.Leave
-        ' The same 0 to 255 rule applies; any component outside it throws.
+        ' The same 0 to 255 rule applies, so a value above 255 is held at 255 here and in each
+        ' colour box below, and the Min and Max boxes keep the drawing's colours in range too.
+        If Val(TextBoxAlpha.Text) > 255 Then TextBoxAlpha.Text = "255"
         RadioButtonColorCustom.BackColor = Color.FromArgb(
             CInt(Val(TextBoxAlpha.Text)),
             CInt(Val(TextBoxRed.Text)),
@@ -615,6 +617,7 @@ Partial Public Class FormMain
 
     ' ============================================================================================================================
     Private Sub TextBoxRed_Leave(sender As Object, e As EventArgs) Handles TextBoxRed.Leave
+        If Val(TextBoxRed.Text) > 255 Then TextBoxRed.Text = "255"
         RadioButtonColorCustom.BackColor = Color.FromArgb(
              CInt(Val(TextBoxAlpha.Text)),
              CInt(Val(TextBoxRed.Text)),
@@ -625,6 +628,7 @@ Partial Public Class FormMain
 
     ' ============================================================================================================================
     Private Sub TextBoxGreen_Leave(sender As Object, e As EventArgs) Handles TextBoxGreen.Leave
+        If Val(TextBoxGreen.Text) > 255 Then TextBoxGreen.Text = "255"
         RadioButtonColorCustom.BackColor = Color.FromArgb(
             CInt(Val(TextBoxAlpha.Text)),
             CInt(Val(TextBoxRed.Text)),
@@ -635,6 +639,7 @@ Partial Public Class FormMain
 
     ' ============================================================================================================================
     Private Sub TextBoxBlue_Leave(sender As Object, e As EventArgs) Handles TextBoxBlue.Leave
+        If Val(TextBoxBlue.Text) > 255 Then TextBoxBlue.Text = "255"
         RadioButtonColorCustom.BackColor = Color.FromArgb(
             CInt(Val(TextBoxAlpha.Text)),
             CInt(Val(TextBoxRed.Text)),
@@ -645,31 +650,37 @@ Partial Public Class FormMain
 
     ' ============================================================================================================================
     Private Sub TextBoxRedMax_Leave(sender As Object, e As EventArgs) Handles TextBoxRedMax.Leave
+        If Val(TextBoxRedMax.Text) > 255 Then TextBoxRedMax.Text = "255"
         ButtonClose.Select()
     End Sub
 
     ' ============================================================================================================================
     Private Sub TextBoxRedMin_Leave(sender As Object, e As EventArgs) Handles TextBoxRedMin.Leave
+        If Val(TextBoxRedMin.Text) > 255 Then TextBoxRedMin.Text = "255"
         ButtonClose.Select()
     End Sub
 
     ' ============================================================================================================================
     Private Sub TextBoxGreenMax_Leave(sender As Object, e As EventArgs) Handles TextBoxGreenMax.Leave
+        If Val(TextBoxGreenMax.Text) > 255 Then TextBoxGreenMax.Text = "255"
         ButtonClose.Select()
     End Sub
 
     ' ============================================================================================================================
     Private Sub TextBoxGreenMin_Leave(sender As Object, e As EventArgs) Handles TextBoxGreenMin.Leave
+        If Val(TextBoxGreenMin.Text) > 255 Then TextBoxGreenMin.Text = "255"
         ButtonClose.Select()
     End Sub
 
     ' ============================================================================================================================
     Private Sub TextBoxBlueMax_Leave(sender As Object, e As EventArgs) Handles TextBoxBlueMax.Leave
+        If Val(TextBoxBlueMax.Text) > 255 Then TextBoxBlueMax.Text = "255"
         ButtonClose.Select()
     End Sub
 
     ' ============================================================================================================================
     Private Sub TextBoxBlueMin_Leave(sender As Object, e As EventArgs) Handles TextBoxBlueMin.Leave
+        If Val(TextBoxBlueMin.Text) > 255 Then TextBoxBlueMin.Text = "255"
         ButtonClose.Select()
     End Sub
 

@@ -80,6 +80,8 @@ Partial Public Class FormMain
         ' CopyFromScreen copies whatever is on screen at these coordinates, including any window
         ' on top. That is why TopMost is set and the camera icon is hidden first.
         grp.CopyFromScreen(New Point(ClientIchiX, CLientIchiY), New Point(0, 0), bitObj.Size)
+        grp.Dispose()
+        Me.TopMost = False
 
         'クリップボードにセットする
         Clipboard.SetImage(bitObj)
@@ -225,7 +227,9 @@ Partial Public Class FormMain
 
         Dim VarI As Integer = CInt(Val(TextBoxAutoValueStart.Text))
         Dim VarJ As Integer = CInt(Val(TextBoxAutoValueEnd.Text))
-        Dim VarK As Integer = CInt(Val(TextBoxAutoValueStep.Text))
+        ' Step takes the sign that leads from Start to End, whatever sign was typed, and a zero
+        ' step is raised to 1, so the sweep always reaches End.
+        Dim VarK As Integer = If(VarJ < VarI, -1, 1) * Math.Max(Math.Abs(CInt(Val(TextBoxAutoValueStep.Text))), 1)
         For DoCnt = VarI To VarJ Step VarK
             ForCnt = ForCnt + 1
         Next
@@ -241,9 +245,8 @@ Partial Public Class FormMain
                 ValueRunModeString = TextBoxRd.Text
         End Select
 
-        ' The result is Step times the sign of (Start - End), and the loop below reads Step from
-        ' this text box.
-        TextBoxAutoValueStep.Text = (Math.Sign(Val(TextBoxAutoValueStart.Text) - Val(TextBoxAutoValueEnd.Text)) * Val(TextBoxAutoValueStep.Text)).ToString
+        ' The loop below reads Step from this text box.
+        TextBoxAutoValueStep.Text = VarK.ToString
         ' AutoValuRunCommonProcess disabled Start while an auto mode is selected, and PerformClick
         ' does nothing on a disabled button, so Start must be enabled again before the loop clicks
         ' it.
@@ -370,6 +373,9 @@ Partial Public Class FormMain
         '-------------------------------------------------------------------------------
         Dim ThisMethodName As String = ThisFormName & "." & System.Reflection.MethodBase.GetCurrentMethod.Name
 
+        ' Leaving a mode raises this event too; only checking it fills in the range.
+        If Not RadioButtonRc.Checked Then Exit Sub
+
         If _
             (TextBoxRc.Text = "") Or
             (TextBoxRm.Text = "") Or
@@ -404,6 +410,8 @@ Partial Public Class FormMain
         '-------------------------------------------------------------------------------
         Dim ThisMethodName As String = ThisFormName & "." & System.Reflection.MethodBase.GetCurrentMethod.Name
 
+        If Not RadioButtonRm.Checked Then Exit Sub
+
         If _
             (TextBoxRc.Text = "") Or
             (TextBoxRm.Text = "") Or
@@ -430,6 +438,8 @@ Partial Public Class FormMain
         '　戻値：なし
         '-------------------------------------------------------------------------------
         Dim ThisMethodName As String = ThisFormName & "." & System.Reflection.MethodBase.GetCurrentMethod.Name
+
+        If Not RadioButtonRd.Checked Then Exit Sub
 
         If _
             (TextBoxRc.Text = "") Or

@@ -28,7 +28,7 @@ Module FunctionFolderResolution
                             CallModule & vbCrLf &
                             vbCrLf &
                             "無視して継続します。"
-            DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, DialogTitle)
+            DialogAnswer = MsgBox(DialogMessage, MsgBoxStyle.YesNo Or MsgBoxStyle.Question, DialogTitle)
 
             ' Yes returns an empty string; No ends the whole program at once.
             If DialogAnswer = vbYes Then

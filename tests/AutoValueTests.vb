@@ -56,6 +56,32 @@ Public Class AutoValueTests
         Next
     End Sub
 
+    <Theory>
+    <InlineData("41", "61", "10", "41 51 61")>
+    <InlineData("61", "41", "10", "61 51 41")>
+    <InlineData("1", "0", "0", "1 0")>
+    <InlineData("50", "50", "-5", "50")>
+    Public Sub SweepStepsFromStartToEndWhateverSignOrZeroWasTyped(First As String, Last As String, AutoStep As String, Expected As String)
+        Dim Drawn As New List(Of String)
+        Dim Record As EventHandler = Sub() Drawn.Add(Form.TextBoxRd.Text)
+        Ui(Sub()
+               DrawingTests.TypeValues("100", "60", "77", "0.1", "300")
+               Form.RadioButtonRd.Checked = True
+               Form.TextBoxCount.Text = "100"
+               Form.TextBoxAutoValueStart.Text = First
+               Form.TextBoxAutoValueEnd.Text = Last
+               Form.TextBoxAutoValueStep.Text = AutoStep
+               Form.CheckBoxAutoValueCamera.Checked = False
+               Form.CheckBoxAutoValueRepeat.Checked = False
+               AddHandler Form.TextBoxRd.TextChanged, Record
+           End Sub)
+        Dim Run = Begin(Sub() Form.ButtonAutoValueRun.PerformClick())
+        Assert.True(Run.Wait(30000))
+        Ui(Sub() RemoveHandler Form.TextBoxRd.TextChanged, Record)
+        ' The last entry is Rd put back to 77.
+        Assert.Equal((Expected & " 77").Split(" "c), Drawn)
+    End Sub
+
     <Fact>
     Public Sub RepeatRunsTheSweepAgainWithShotsOnlyInTheFirstPass()
         Dim Desktop = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")

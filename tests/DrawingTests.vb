@@ -70,6 +70,40 @@ Public Class DrawingTests
            End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AutoColourHoldsAChannelWhoseMinIsItsMax()
+        Ui(Sub()
+               TypeValues("100", "60", "100", "0.1", "300")
+               Form.RadioButtonColorCustom.Checked = True
+               Form.CheckBoxAutoColor.Checked = True
+               Form.TextBoxAlpha.Text = "255"
+               Form.TextBoxRedMin.Text = "0" : Form.TextBoxGreenMin.Text = "0" : Form.TextBoxBlueMin.Text = "0"
+               Form.TextBoxRedMax.Text = "0" : Form.TextBoxGreenMax.Text = "207" : Form.TextBoxBlueMax.Text = "207"
+               Form.TextBoxColorChangeStep.Text = "1"
+               Form.ButtonStart.PerformClick()
+               ' Red stays at 0, green climbs to 207 by point 209, then blue climbs to 91 by point 300.
+               Assert.True(DotHas(CurvePoint(100, 60, 100, 0.1, 300), Color.FromArgb(255, 0, 207, 91)))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ColourBoxAbove255IsHeldAt255WhenLeft()
+        Ui(Sub()
+               TypeValues("100", "60", "100", "0.1", "300")
+               Form.RadioButtonColorCustom.Checked = True
+               Form.CheckBoxAutoColor.Checked = False
+               Form.TextBoxAlpha.Text = "255"
+               Form.TextBoxRed.Text = "300"
+               ClickOn(Form.TextBoxRed, "OnLeave")
+               Assert.Equal("255", Form.TextBoxRed.Text)
+               ' Start copies each Min box into the colour, so a Min above 255 must not reach it.
+               Form.TextBoxRedMin.Text = "256" : Form.TextBoxGreenMin.Text = "0" : Form.TextBoxBlueMin.Text = "0"
+               ClickOn(Form.TextBoxRedMin, "OnLeave")
+               Form.ButtonStart.PerformClick()
+               Assert.True(DotHas(CurvePoint(100, 60, 100, 0.1, 150), Color.FromArgb(255, 255, 0, 0)))
+           End Sub)
+    End Sub
+
     <Theory>
     <InlineData("0")>
     <InlineData("1")>
