@@ -56,6 +56,22 @@ Public Class AutoValueTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Chooses the Rd sweep of Rc 100, Rm 60, Rd 77 at 100 points with the given range, and
+    ''' records each Rd text through Record.
+    ''' </summary>
+    Private Shared Sub SetUpRdSweep(First As String, Last As String, AutoStep As String, Camera As Boolean, Repeat As Boolean, Record As EventHandler)
+        DrawingTests.TypeValues("100", "60", "77", "0.1", "300")
+        Form.RadioButtonRd.Checked = True
+        Form.TextBoxCount.Text = "100"
+        Form.TextBoxAutoValueStart.Text = First
+        Form.TextBoxAutoValueEnd.Text = Last
+        Form.TextBoxAutoValueStep.Text = AutoStep
+        Form.CheckBoxAutoValueCamera.Checked = Camera
+        Form.CheckBoxAutoValueRepeat.Checked = Repeat
+        AddHandler Form.TextBoxRd.TextChanged, Record
+    End Sub
+
     <Theory>
     <InlineData("41", "61", "10", "41 51 61")>
     <InlineData("61", "41", "10", "61 51 41")>
@@ -64,17 +80,7 @@ Public Class AutoValueTests
     Public Sub SweepStepsFromStartToEndWhateverSignOrZeroWasTyped(First As String, Last As String, AutoStep As String, Expected As String)
         Dim Drawn As New List(Of String)
         Dim Record As EventHandler = Sub() Drawn.Add(Form.TextBoxRd.Text)
-        Ui(Sub()
-               DrawingTests.TypeValues("100", "60", "77", "0.1", "300")
-               Form.RadioButtonRd.Checked = True
-               Form.TextBoxCount.Text = "100"
-               Form.TextBoxAutoValueStart.Text = First
-               Form.TextBoxAutoValueEnd.Text = Last
-               Form.TextBoxAutoValueStep.Text = AutoStep
-               Form.CheckBoxAutoValueCamera.Checked = False
-               Form.CheckBoxAutoValueRepeat.Checked = False
-               AddHandler Form.TextBoxRd.TextChanged, Record
-           End Sub)
+        Ui(Sub() SetUpRdSweep(First, Last, AutoStep, False, False, Record))
         Dim Run = Begin(Sub() Form.ButtonAutoValueRun.PerformClick())
         Assert.True(Run.Wait(30000))
         Ui(Sub() RemoveHandler Form.TextBoxRd.TextChanged, Record)
@@ -87,17 +93,7 @@ Public Class AutoValueTests
         Dim Desktop = Environment.GetEnvironmentVariable("XDG_DESKTOP_DIR")
         Dim Drawn As New List(Of String)
         Dim Record As EventHandler = Sub() Drawn.Add(Form.TextBoxRd.Text)
-        Ui(Sub()
-               DrawingTests.TypeValues("100", "60", "77", "0.1", "300")
-               Form.RadioButtonRd.Checked = True
-               Form.TextBoxCount.Text = "100"
-               Form.TextBoxAutoValueStart.Text = "77"
-               Form.TextBoxAutoValueEnd.Text = "67"
-               Form.TextBoxAutoValueStep.Text = "-10"
-               Form.CheckBoxAutoValueCamera.Checked = True
-               Form.CheckBoxAutoValueRepeat.Checked = True
-               AddHandler Form.TextBoxRd.TextChanged, Record
-           End Sub)
+        Ui(Sub() SetUpRdSweep("77", "67", "-10", True, True, Record))
         Dim Run = Begin(Sub() Form.ButtonAutoValueRun.PerformClick())
         ' Repeat is turned off during the second pass, which then ends the run.
         Assert.True(WaitFor(Function() Drawn.Count >= 3, 30))

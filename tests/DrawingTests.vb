@@ -52,17 +52,25 @@ Public Class DrawingTests
            End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Draws 300 points in the custom colour with auto colour on, every channel from Min 0, green
+    ''' and blue up to 207 and red up to RedMax.
+    ''' </summary>
+    Private Shared Sub DrawWithAutoColour(RedMax As String, ChangeStep As String)
+        TypeValues("100", "60", "100", "0.1", "300")
+        Form.RadioButtonColorCustom.Checked = True
+        Form.CheckBoxAutoColor.Checked = True
+        Form.TextBoxAlpha.Text = "255"
+        Form.TextBoxRedMin.Text = "0" : Form.TextBoxGreenMin.Text = "0" : Form.TextBoxBlueMin.Text = "0"
+        Form.TextBoxRedMax.Text = RedMax : Form.TextBoxGreenMax.Text = "207" : Form.TextBoxBlueMax.Text = "207"
+        Form.TextBoxColorChangeStep.Text = ChangeStep
+        Form.ButtonStart.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub CustomColourWithAutoColourStepsTheRedChannel()
         Ui(Sub()
-               TypeValues("100", "60", "100", "0.1", "300")
-               Form.RadioButtonColorCustom.Checked = True
-               Form.CheckBoxAutoColor.Checked = True
-               Form.TextBoxAlpha.Text = "255"
-               Form.TextBoxRedMin.Text = "0" : Form.TextBoxGreenMin.Text = "0" : Form.TextBoxBlueMin.Text = "0"
-               Form.TextBoxRedMax.Text = "207" : Form.TextBoxGreenMax.Text = "207" : Form.TextBoxBlueMax.Text = "207"
-               Form.TextBoxColorChangeStep.Text = "2"
-               Form.ButtonStart.PerformClick()
+               DrawWithAutoColour("207", "2")
                ' 150 colour changes: the first sets the minimum, the other 149 raise red by one.
                Assert.Equal("149", Form.TextBoxRed.Text)
                Assert.True(DotHas(CurvePoint(100, 60, 100, 0.1, 300), Color.FromArgb(255, 149, 0, 0)))
@@ -73,14 +81,7 @@ Public Class DrawingTests
     <Fact>
     Public Sub AutoColourHoldsAChannelWhoseMinIsItsMax()
         Ui(Sub()
-               TypeValues("100", "60", "100", "0.1", "300")
-               Form.RadioButtonColorCustom.Checked = True
-               Form.CheckBoxAutoColor.Checked = True
-               Form.TextBoxAlpha.Text = "255"
-               Form.TextBoxRedMin.Text = "0" : Form.TextBoxGreenMin.Text = "0" : Form.TextBoxBlueMin.Text = "0"
-               Form.TextBoxRedMax.Text = "0" : Form.TextBoxGreenMax.Text = "207" : Form.TextBoxBlueMax.Text = "207"
-               Form.TextBoxColorChangeStep.Text = "1"
-               Form.ButtonStart.PerformClick()
+               DrawWithAutoColour("0", "1")
                ' Red stays at 0, green climbs to 207 by point 209, then blue climbs to 91 by point 300.
                Assert.True(DotHas(CurvePoint(100, 60, 100, 0.1, 300), Color.FromArgb(255, 0, 207, 91)))
            End Sub)
