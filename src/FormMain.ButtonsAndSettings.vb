@@ -214,7 +214,7 @@ Partial Public Class FormMain
             ' Str gives positive numbers a leading space, so Right(..., 2) keeps the last two
             ' digits as the slot key. For example, Ctr 7 gives " 107" and then "07". Keys repeat
             ' after 100 slots, since Ctr 100 gives "00" again.
-            Bangou = Microsoft.VisualBasic.Right(Str(100 + CInt(Ctr)), 2)
+            Bangou = Microsoft.VisualBasic.Right(Str(100 + Ctr), 2)
 
             ' In Load mode only slots with stored data are clickable; empty slots also lose their
             ' border.
@@ -263,7 +263,7 @@ Partial Public Class FormMain
 
         For Ctr = 0 To PictureBoxArray.Length - 1
 
-            Bangou = Microsoft.VisualBasic.Right(Str(100 + CInt(Ctr)), 2)
+            Bangou = Microsoft.VisualBasic.Right(Str(100 + Ctr), 2)
 
             ' In Clear mode only slots that hold data are offered.
             If My.Settings("DrawData" & Bangou) = "" Then
@@ -292,7 +292,7 @@ Partial Public Class FormMain
 
         For Ctr = 0 To PictureBoxArray.Length - 1
 
-            Bangou = Microsoft.VisualBasic.Right(Str(100 + CInt(Ctr)), 2)
+            Bangou = Microsoft.VisualBasic.Right(Str(100 + Ctr), 2)
 
             ' With no favourite mode chosen, no slot is clickable, and the mode buttons and auto
             ' value group are enabled again.

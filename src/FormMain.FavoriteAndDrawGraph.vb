@@ -362,9 +362,9 @@ Partial Public Class FormMain
             End If
 
             If RadioButtonColorCustom.Checked Then
-                TextBoxRed.Text = TextBoxRedMin.Text.ToString
-                TextBoxGreen.Text = TextBoxGreenMin.Text.ToString
-                TextBoxBlue.Text = TextBoxBlueMin.Text.ToString
+                TextBoxRed.Text = TextBoxRedMin.Text
+                TextBoxGreen.Text = TextBoxGreenMin.Text
+                TextBoxBlue.Text = TextBoxBlueMin.Text
             End If
 
             AlphaP = Val(TextBoxAlpha.Text)

@@ -43,13 +43,13 @@ Partial Public Class FormMain
                 If AutoValueRunFLag = True Then
                     Select Case AutoValueRunMode
                         Case "Rc"
-                            FileName = Title & " Rc_" & TextBoxRc.Text.ToString & ".png"
+                            FileName = Title & " Rc_" & TextBoxRc.Text & ".png"
                         Case "Rm"
-                            FileName = Title & " Rm_" & TextBoxRm.Text.ToString & ".png"
+                            FileName = Title & " Rm_" & TextBoxRm.Text & ".png"
                         Case "Rd"
-                            FileName = Title & " Rd_" & TextBoxRd.Text.ToString & ".png"
+                            FileName = Title & " Rd_" & TextBoxRd.Text & ".png"
                         Case "CCS"
-                            FileName = Title & " ColorChangeStep_" & TextBoxColorChangeStep.Text.ToString & ".png"
+                            FileName = Title & " ColorChangeStep_" & TextBoxColorChangeStep.Text & ".png"
                         Case Else
                             ' An unknown mode ends the whole program through End. Nothing is
                             ' saved.
@@ -173,7 +173,7 @@ Partial Public Class FormMain
         ' Writing the new text raises this handler again, but Val is then non-zero, so it does not
         ' loop.
         If Val(TextBoxCount.Text) = 0 Then
-            TextBoxCount.Text = "2147483647"
+            TextBoxCount.Text = Integer.MaxValue.ToString
         End If
 
         JikkouKakunin(ThisMethodName)
@@ -225,12 +225,12 @@ Partial Public Class FormMain
         Dim DoCount As Integer = 0
 
 
-        Dim VarI As Integer = CInt(Val(TextBoxAutoValueStart.Text))
-        Dim VarJ As Integer = CInt(Val(TextBoxAutoValueEnd.Text))
+        Dim StartValue As Integer = CInt(Val(TextBoxAutoValueStart.Text))
+        Dim EndValue As Integer = CInt(Val(TextBoxAutoValueEnd.Text))
         ' Step takes the sign that leads from Start to End, whatever sign was typed, and a zero
         ' step is raised to 1, so the sweep always reaches End.
-        Dim VarK As Integer = If(VarJ < VarI, -1, 1) * Math.Max(Math.Abs(CInt(Val(TextBoxAutoValueStep.Text))), 1)
-        For DoCnt = VarI To VarJ Step VarK
+        Dim StepValue As Integer = If(EndValue < StartValue, -1, 1) * Math.Max(Math.Abs(CInt(Val(TextBoxAutoValueStep.Text))), 1)
+        For DoCnt = StartValue To EndValue Step StepValue
             ForCnt = ForCnt + 1
         Next
 
@@ -246,7 +246,7 @@ Partial Public Class FormMain
         End Select
 
         ' The loop below reads Step from this text box.
-        TextBoxAutoValueStep.Text = VarK.ToString
+        TextBoxAutoValueStep.Text = StepValue.ToString
         ' AutoValuRunCommonProcess disabled Start while an auto mode is selected, and PerformClick
         ' does nothing on a disabled button, so Start must be enabled again before the loop clicks
         ' it.
@@ -259,10 +259,10 @@ Partial Public Class FormMain
             ' after each value.
             DoCount = ForCnt
 
-            Dim VarA As Integer = CInt(Val(TextBoxAutoValueStart.Text))
-            Dim VarB As Integer = CInt(Val(TextBoxAutoValueEnd.Text))
-            Dim VarC As Integer = CInt(Val(TextBoxAutoValueStep.Text))
-            For DoCnt = VarA To VarB Step VarC
+            Dim PassStart As Integer = CInt(Val(TextBoxAutoValueStart.Text))
+            Dim PassEnd As Integer = CInt(Val(TextBoxAutoValueEnd.Text))
+            Dim PassStep As Integer = CInt(Val(TextBoxAutoValueStep.Text))
+            For DoCnt = PassStart To PassEnd Step PassStep
 
                 ProgressGraph = FunctionProgressGraph.FuncProgressGraph(ThisMethodName, DoCount.ToString)
                 Me.Text = DialogTitle & "  " & ProgressGraph
@@ -396,7 +396,7 @@ Partial Public Class FormMain
             TextBoxAutoValueStep.Text = Int(Val(TextBoxAutoValueEnd.Text) / 10 * -1).ToString
             ' Setting "0" raises TextChanged on Count, which turns it into 2147483647, so an auto
             ' run starts with the largest Count.
-            TextBoxCount.Text = CStr(0)
+            TextBoxCount.Text = "0"
             AutoValuRunCommonProcess(ThisMethodName, AutoValueRunMode)
         End If
 
@@ -426,7 +426,7 @@ Partial Public Class FormMain
             TextBoxAutoValueStart.Text = TextBoxRm.Text
             TextBoxAutoValueEnd.Text = Int(Val(TextBoxRm.Text) / 2).ToString
             TextBoxAutoValueStep.Text = Int(Val(TextBoxAutoValueEnd.Text) / 10 * -1).ToString
-            TextBoxCount.Text = CStr(0)
+            TextBoxCount.Text = "0"
             AutoValuRunCommonProcess(ThisMethodName, AutoValueRunMode)
         End If
     End Sub
@@ -455,7 +455,7 @@ Partial Public Class FormMain
             TextBoxAutoValueStart.Text = TextBoxRd.Text
             TextBoxAutoValueEnd.Text = Int(Val(TextBoxRd.Text) / 2).ToString
             TextBoxAutoValueStep.Text = Int(Val(TextBoxAutoValueEnd.Text) / 10 * -1).ToString
-            TextBoxCount.Text = CStr(0)
+            TextBoxCount.Text = "0"
             AutoValuRunCommonProcess(ThisMethodName, AutoValueRunMode)
         End If
     End Sub

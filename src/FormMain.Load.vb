@@ -346,9 +346,7 @@ Partial Public Class FormMain
             Me.Cursor = New Cursor(StartupCursor)
         End If
         If Not StartupPointer = "" Then
-            Dim asm As System.Reflection.Assembly = System.Reflection.Assembly.GetExecutingAssembly()
-            Dim img As Image = Image.FromFile(StartupPointer)
-            PictureBoxPointer.Image = img
+            PictureBoxPointer.Image = Image.FromFile(StartupPointer)
         End If
         ' Kept last so the Clear handler runs with every restored setting and preset image already
         ' in place.

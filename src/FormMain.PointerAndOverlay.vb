@@ -31,8 +31,7 @@ Partial Public Class FormMain
         PictureBoxPointer.Visible = True
 
         ' The cursor comes from a separate 60 resource, while the preview above uses the 32 icon.
-        Dim CP As New System.Windows.Forms.Cursor(My.Resources.As_Aya_60.Handle)
-        Me.Cursor = CP
+        Me.Cursor = New Cursor(My.Resources.As_Aya_60.Handle)
 
         TempPointerName = "Aya"
         My.Settings("CursorPointerName") = TempPointerName
@@ -48,8 +47,7 @@ Partial Public Class FormMain
         PictureBoxPointer.Image = bmp
         PictureBoxPointer.Visible = True
 
-        Dim CP As New System.Windows.Forms.Cursor(My.Resources.As_Mika_60.Handle)
-        Me.Cursor = CP
+        Me.Cursor = New Cursor(My.Resources.As_Mika_60.Handle)
 
         TempPointerName = "Mika"
         My.Settings("CursorPointerName") = TempPointerName
@@ -65,8 +63,7 @@ Partial Public Class FormMain
         PictureBoxPointer.Image = bmp
         PictureBoxPointer.Visible = True
 
-        Dim CP As New System.Windows.Forms.Cursor(My.Resources.As_Riku_60.Handle)
-        Me.Cursor = CP
+        Me.Cursor = New Cursor(My.Resources.As_Riku_60.Handle)
 
         TempPointerName = "Riku"
         My.Settings("CursorPointerName") = TempPointerName

@@ -4,11 +4,7 @@ Option Explicit On
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' This Const has the same Double value as Math.PI. Within this class, an unqualified PI refers
-    ''' to this constant.
-    ''' </summary>
-    Private Const PI As Double = 3.141592653589793
+    Private Const PI As Double = Math.PI
 
     Private x As Integer
     Private y As Integer

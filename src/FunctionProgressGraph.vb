@@ -8,8 +8,6 @@ Module FunctionProgressGraph
         Dim MethodName As String = System.Reflection.MethodBase.GetCurrentMethod.Name
 
 
-        Dim stGraph As String
-
         ' Starts with one full-width space, so an empty string still returns that space plus "
         ' ".
         Dim GraphBuf As String = "　"
@@ -78,9 +76,7 @@ Module FunctionProgressGraph
         End If
 
         ' buf と 数値を合体させて 戻す
-        stGraph = GraphBuf & " " & ShindoSuuchi
-
-        Return stGraph
+        Return GraphBuf & " " & ShindoSuuchi
 
     End Function
 
