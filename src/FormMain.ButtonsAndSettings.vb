@@ -685,7 +685,7 @@ Partial Public Class FormMain
     End Sub
 
     ' ============================================================================================================================
-    Private Sub TextBoxChangeStep_Leave(sender As Object, e As EventArgs) Handles TextBoxColorChangeStep.Leave
+    Private Sub TextBoxColorChangeStep_Leave(sender As Object, e As EventArgs) Handles TextBoxColorChangeStep.Leave
         ButtonClose.Select()
     End Sub
 

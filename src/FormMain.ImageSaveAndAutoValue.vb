@@ -773,7 +773,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub RadioButtonPointerUnused_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButtonCursorPointerUnused.CheckedChanged
+    Private Sub RadioButtonCursorPointerUnused_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButtonCursorPointerUnused.CheckedChanged
         '-------------------------------------------------------------------------------
         '　機能：マウスポインタ設定
         '　引数：なし
